@@ -9,7 +9,7 @@ Public Module VerificaVies
     ''' an invalid number.
     ''' </summary>
     Public Function VerificaPartitaIvaVies(codiceStato As String, partitaIva As String) As Boolean
-        Dim url As String = "http://ec.europa.eu/taxation_customs/vies/services/checkVatService"
+        Dim url As String = If(Environment.GetEnvironmentVariable("VIES_URL"), "http://ec.europa.eu/taxation_customs/vies/services/checkVatService")
 
         ' These lines run before the Try, so a Nothing argument throws to the caller instead of
         ' being caught below.
