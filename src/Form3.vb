@@ -25,12 +25,11 @@ Public Class Form3
         ' "12,5" becomes 12.
         a = Val(TextBoxPercentuale.Text) / 100
         a = a * 1.04
-        ' CDbl follows the current culture and throws on text that is not a number, unlike Val.
-        b = Val(CDbl(TextBox2.Text) / 100)
+        b = Val(TextBox2.Text) / 100
         c = Val(TextBox3.Text) / 100
-        ' If either the cassa rate or the ritenuta rate is zero, coef becomes 0. Both calculations
-        ' then take the branch that ignores cassa and ritenuta entirely.
-        If b = 0 Or c = 0 Then
+        ' Only when both the cassa rate and the ritenuta rate are zero does coef become 0. Both
+        ' calculations then take the branch that ignores cassa and ritenuta entirely.
+        If b = 0 And c = 0 Then
             coef = 0
             Exit Sub
         End If
