@@ -51,7 +51,7 @@ Partial Class Form2
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(70, 15)
+        Me.Label2.Location = New System.Drawing.Point(100, 15)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(60, 13)
         Me.Label2.TabIndex = 2
@@ -59,9 +59,9 @@ Partial Class Form2
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(70, 35)
+        Me.TextBox2.Location = New System.Drawing.Point(100, 35)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(160, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(130, 20)
         Me.TextBox2.TabIndex = 3
         '
         'Button1
