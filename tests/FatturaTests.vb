@@ -6,7 +6,7 @@ Imports iTextSharp.text.pdf
 ''' <summary>
 ''' Opens "Compila file fattura" as the program does: 1000 at IVA 22, cassa 4, ritenuta 20 and 50
 ''' of exempt costs worked out in Calcolo Fattura, then Salva File Fattura. The invoice window goes
-''' to job and is closed with its Esci; what the calling window shows then is returned.
+''' to job and is closed with its Esci; Calcolo Fattura, open again, is returned.
 ''' </summary>
 Module Fattura
     Function Apri(job As Action(Of Form4)) As Form3
@@ -23,13 +23,13 @@ Module Fattura
                                                                End Sub)
         Return form3
     End Function
-
-    Function TempFile(extension As String) As String
-        Return Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & extension)
-    End Function
 End Module
 
 Public Class FatturaTests
+    Private Shared Function TempFile(extension As String) As String
+        Return Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & extension)
+    End Function
+
     <Fact>
     Public Sub Salva_File_Fattura_carries_the_imponibile_over_and_Esci_comes_back()
         Dim imponibile As String = Nothing
@@ -39,42 +39,37 @@ Public Class FatturaTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Dati_Ditta_are_saved_to_a_kkd_file_and_loaded_back()
-        Dim percorso = TempFile(".kkd")
-        Dim values = {"Rossi Srl", "12345678903", "RSSMRA80A01H501U", "Via Roma 1", "00100", "Roma", "RM", "IT60X0542811101000000123456"}
+    ' Types values into the boxes, saves them with one menu item, empties the boxes and loads the
+    ' file back with the other.
+    Private Shared Sub SalvaECarica(estensione As String, values As String(), boxes As Func(Of Form4, TextBox()),
+                                    salva As Func(Of Form4, ToolStripMenuItem), carica As Func(Of Form4, ToolStripMenuItem))
+        Dim percorso = TempFile(estensione)
         Fattura.Apri(Sub(form4)
-                         Dim boxes = {form4.nome_ditta, form4.pi_ditta, form4.cf_ditta, form4.sede_ditta, form4.TextBox3, form4.TextBox4, form4.TextBox5, form4.TextBox10}
-                         For i = 0 To 7
-                             boxes(i).Text = values(i)
+                         For i = 0 To values.Length - 1
+                             boxes(form4)(i).Text = values(i)
                          Next
-                         Answer.Run(Sub() form4.DatiDittaToolStripMenuItem.PerformClick(), percorso)
+                         Answer.Run(Sub() salva(form4).PerformClick(), percorso)
                          Assert.Equal(values, File.ReadAllLines(percorso))
-                         For Each box In boxes
+                         For Each box In boxes(form4)
                              box.Text = ""
                          Next
-                         Answer.Run(Sub() form4.CaricaDatiDittaToolStripMenuItem.PerformClick(), percorso)
-                         Assert.Equal(values, boxes.Select(Function(b) b.Text))
+                         Answer.Run(Sub() carica(form4).PerformClick(), percorso)
+                         Assert.Equal(values, boxes(form4).Select(Function(b) b.Text))
                      End Sub).Dispose()
     End Sub
 
     <Fact>
+    Public Sub Dati_Ditta_are_saved_to_a_kkd_file_and_loaded_back()
+        SalvaECarica(".kkd", {"Rossi Srl", "12345678903", "RSSMRA80A01H501U", "Via Roma 1", "00100", "Roma", "RM", "IT60X0542811101000000123456"},
+                     Function(f) {f.nome_ditta, f.pi_ditta, f.cf_ditta, f.sede_ditta, f.TextBox3, f.TextBox4, f.TextBox5, f.TextBox10},
+                     Function(f) f.DatiDittaToolStripMenuItem, Function(f) f.CaricaDatiDittaToolStripMenuItem)
+    End Sub
+
+    <Fact>
     Public Sub Dati_Cliente_are_saved_to_a_uus_file_and_loaded_back()
-        Dim percorso = TempFile(".uus")
-        Dim values = {"Bianchi SpA", "01234567897", "01234567897", "Corso Italia 5", "20100", "Milano", "MI"}
-        Fattura.Apri(Sub(form4)
-                         Dim boxes = {form4.mittente, form4.pi_mittente, form4.cf_mittente, form4.sede_mittente, form4.TextBox6, form4.TextBox7, form4.TextBox8}
-                         For i = 0 To 6
-                             boxes(i).Text = values(i)
-                         Next
-                         Answer.Run(Sub() form4.DatiDitaDellaFatturaToolStripMenuItem.PerformClick(), percorso)
-                         Assert.Equal(values, File.ReadAllLines(percorso))
-                         For Each box In boxes
-                             box.Text = ""
-                         Next
-                         Answer.Run(Sub() form4.CaricaDittaFatturaToolStripMenuItem.PerformClick(), percorso)
-                         Assert.Equal(values, boxes.Select(Function(b) b.Text))
-                     End Sub).Dispose()
+        SalvaECarica(".uus", {"Bianchi SpA", "01234567897", "01234567897", "Corso Italia 5", "20100", "Milano", "MI"},
+                     Function(f) {f.mittente, f.pi_mittente, f.cf_mittente, f.sede_mittente, f.TextBox6, f.TextBox7, f.TextBox8},
+                     Function(f) f.DatiDitaDellaFatturaToolStripMenuItem, Function(f) f.CaricaDittaFatturaToolStripMenuItem)
     End Sub
 
     <Fact>
