@@ -9,15 +9,16 @@ Public Class ViesStandIn
     Private ReadOnly server As Process
 
     Public Sub New()
+        Dim script = Path.Combine("stubs", "vies", "vies_stub.py")
         Dim cartella = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until File.Exists(Path.Combine(cartella.FullName, "stubs", "vies", "vies_stub.py"))
+        Do Until File.Exists(Path.Combine(cartella.FullName, script))
             cartella = cartella.Parent
         Loop
         Dim libera As New TcpListener(Net.IPAddress.Loopback, 0)
         libera.Start()
         Dim porta = CType(libera.LocalEndpoint, Net.IPEndPoint).Port
         libera.Stop()
-        server = Process.Start(New ProcessStartInfo("python3", $"""{Path.Combine(cartella.FullName, "stubs", "vies", "vies_stub.py")}"" {porta}") With {.UseShellExecute = False})
+        server = Process.Start(New ProcessStartInfo("python3", $"""{Path.Combine(cartella.FullName, script)}"" {porta}") With {.UseShellExecute = False})
         Environment.SetEnvironmentVariable("VIES_URL", $"http://127.0.0.1:{porta}/")
         For tentativo = 1 To 100
             Try
