@@ -290,8 +290,12 @@ Public Class Form4
 
     Private Sub CodiceFiscaleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CodiceFiscaleToolStripMenuItem.Click
         ' The relative name is resolved against the current directory. If the program is not
-        ' found, Shell throws and nothing here catches it.
-        Shell("Codice_Fiscale.exe", AppWinStyle.NormalNoFocus, False, -1)
+        ' found, the error is shown.
+        Try
+            Shell("Codice_Fiscale.exe", AppWinStyle.NormalNoFocus, False, -1)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub PartitaIVAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PartitaIVAToolStripMenuItem.Click

@@ -113,7 +113,11 @@ Public Class VerificaTests
     End Sub
 
     <Fact>
-    Public Sub Codice_Fiscale_starts_the_separate_program_from_the_current_folder()
+    Public Sub Codice_Fiscale_starts_the_separate_program_from_the_current_folder_or_says_it_is_missing()
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Dim messaggi As List(Of String) = Nothing
+        Fattura.Apri(Sub(form4) messaggi = Answer.Run(Sub() form4.CodiceFiscaleToolStripMenuItem.PerformClick())).Dispose()
+        Assert.Single(messaggi)
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Dim prima = Process.GetProcesses().Select(Function(p) p.Id).ToList()
         Fattura.Apri(Sub(form4) form4.CodiceFiscaleToolStripMenuItem.PerformClick()).Dispose()
