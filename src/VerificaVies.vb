@@ -47,10 +47,15 @@ Public Module VerificaVies
 
                         Dim responseText As String = reader.ReadToEnd()
                         ' The raw reply is shown and saved before the check, so it is kept for
-                        ' valid and invalid answers alike.
+                        ' valid and invalid answers alike. A failed save is shown and leaves the
+                        ' answer as it is.
                         Form2.TextBox3.Text = responseText
 
-                        SalvaDati(responseText)
+                        Try
+                            SalvaDati(responseText)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message)
+                        End Try
 
                         If responseText.Contains("<ns2:valid>true</ns2:valid>") Then
                             Return True  ' La Partita IVA è valida
