@@ -176,7 +176,7 @@ Public Class Form3
         ' These shared values must be set before Form4 opens. This form stays hidden until that
         ' dialog closes.
         imponi = TextBoxTotale.Text
-        IMPUS = Val(TextBoxTotale.Text)
+        IMPUS = Val(TextBoxTotale.Text.Replace(",", "."))
         cassax = Val(TextBox2.Text) / 100
         rite = Val(TextBox3.Text) / 100
         ivan = Val(TextBoxPercentuale.Text) / 100

@@ -193,9 +193,10 @@ Public Class Form4
                 Dim nomefile As String = salvaFile.FileName
 
                 ' Val reads only a leading number with "." as the decimal point, whatever the
-                ' culture. "1000.00" gives 1000, "1.000,50" gives 1, and text that doesn't start
-                ' with a number gives 0.
-                importo = CDec(Val(TextBox1.Text))
+                ' culture, so the comma that Calcolo Inverso writes ("819,67") is read as one.
+                ' "1000.00" gives 1000, "1.000,50" gives 1, and text that doesn't start with a
+                ' number gives 0.
+                importo = CDec(Val(TextBox1.Text.Replace(",", ".")))
                 GeneraFatturaPdf(importo, nomefile)
 
             End If
@@ -210,7 +211,7 @@ Public Class Form4
 
         Try
 
-            Dim imponibile As Decimal = CDec(Val(TextBox1.Text))
+            Dim imponibile As Decimal = CDec(Val(TextBox1.Text.Replace(",", ".")))
             ' filetxt receives these three values multiplied by 100, e.g. 0.04 becomes 4.
             Dim prova As Decimal = cassax * 100
             Dim prova1 As Decimal = ivan * 100

@@ -97,6 +97,23 @@ Public Class FatturaTests
     End Sub
 
     <Fact>
+    Public Sub Exports_keep_the_cents_of_the_imponibile_from_Calcolo_Inverso()
+        Dim percorso = TempFile(".txt")
+        Using form3 As New Form3
+            form3.Show()
+            form3.CheckBox1.Checked = True
+            form3.TextBox6.Text = "1000"
+            form3.ButtonCalcola.PerformClick()
+            Answer.Run(Sub() form3.Button1.PerformClick(), onForm:=Sub(f)
+                                                                   Answer.Run(Sub() CType(f, Form4).FileTXTToolStripMenuItem.PerformClick(), percorso)
+                                                                   CType(f, Form4).EsciToolStripMenuItem.PerformClick()
+                                                               End Sub)
+        End Using
+        Assert.Contains("Totale Fattura: € 1.000,00", File.ReadAllText(percorso))
+        Assert.Equal(819.67D, IMPUS)
+    End Sub
+
+    <Fact>
     Public Sub Fattura_Eletronica_writes_the_FatturaPA_file_to_the_desktop_and_needs_an_IBAN()
         Dim percorso = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "IT12345678903_0007.xml")
         File.Delete(percorso)
