@@ -196,7 +196,7 @@ Public Class Form4
                 ' culture, so the comma that Calcolo Inverso writes ("819,67") is read as one.
                 ' "1000.00" gives 1000, "1.000,50" gives 1, and text that doesn't start with a
                 ' number gives 0.
-                importo = CDec(Val(TextBox1.Text.Replace(",", ".")))
+                importo = Val(TextBox1.Text.Replace(",", "."))
                 GeneraFatturaPdf(importo, nomefile)
 
             End If
@@ -211,11 +211,7 @@ Public Class Form4
 
         Try
 
-            Dim imponibile As Decimal = CDec(Val(TextBox1.Text.Replace(",", ".")))
-            ' filetxt receives these three values multiplied by 100, e.g. 0.04 becomes 4.
-            Dim prova As Decimal = cassax * 100
-            Dim prova1 As Decimal = ivan * 100
-            Dim prova2 As Decimal = rite * 100
+            Dim imponibile As Decimal = Val(TextBox1.Text.Replace(",", "."))
 
             Dim salvaFile As New SaveFileDialog()
 
@@ -225,7 +221,8 @@ Public Class Form4
             If salvaFile.ShowDialog() = DialogResult.OK Then
                 Dim nomefile As String = salvaFile.FileName
 
-                filetxt(nomefile, imponibile, prova, prova1, prova2)
+                ' filetxt takes the rates multiplied by 100, e.g. 0.04 becomes 4.
+                filetxt(nomefile, imponibile, cassax * 100, ivan * 100, rite * 100)
 
             End If
         Catch ex As Exception
@@ -233,13 +230,12 @@ Public Class Form4
         End Try
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' TextBox1 is read-only, so imponi is the only source of the amount used by the exports.
         ' The year replaces the designer default in TextBox9.
         TextBox1.Text = imponi
-        Dim a As String = Year(Now).ToString
-        TextBox9.Text = a
+        TextBox9.Text = Year(Now).ToString
 
     End Sub
 
