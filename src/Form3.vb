@@ -1,11 +1,9 @@
 Public Class Form3
     ' Cassa = TextBox4 ...R.A. = TextBox5 ... Tot. IVA = TextBox7 ... dare = TextBox6 ...
-    Private coef, a, b, c, d As Double
+    Private coef, ivaConCassa, aliquotaCassa, aliquotaRitenuta As Double
     Private inve As Boolean
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim desktop As String
-        desktop = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        dirdeskop = desktop + "\"
+        dirdeskop = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\"
         Me.Text = "Calcolo Fattura"
         Cancella()
     End Sub
@@ -23,18 +21,17 @@ Public Class Form3
     Private Sub percent()
         ' Val reads only the leading number and always takes a dot as the decimal separator, so
         ' "12,5" becomes 12.
-        a = Val(TextBoxPercentuale.Text) / 100
-        a = a * 1.04
-        b = Val(TextBox2.Text) / 100
-        c = Val(TextBox3.Text) / 100
+        ivaConCassa = Val(TextBoxPercentuale.Text) / 100
+        ivaConCassa = ivaConCassa * 1.04
+        aliquotaCassa = Val(TextBox2.Text) / 100
+        aliquotaRitenuta = Val(TextBox3.Text) / 100
         ' Only when both the cassa rate and the ritenuta rate are zero does coef become 0. Both
         ' calculations then take the branch that ignores cassa and ritenuta entirely.
-        If b = 0 And c = 0 Then
+        If aliquotaCassa = 0 And aliquotaRitenuta = 0 Then
             coef = 0
             Exit Sub
         End If
-        d = b - c + a
-        coef = d
+        coef = aliquotaCassa - aliquotaRitenuta + ivaConCassa
     End Sub
     Private Sub ButtonCalcola_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCalcola.Click
         ' Saving stays disabled until a calculation succeeds, because every failure path goes
@@ -75,15 +72,15 @@ Public Class Form3
         TextBox6.Text.Replace(".", ",")
 
         percent()
-        Dim z As Boolean
+        Dim conCassaRitenuta As Boolean
         If coef = 0 Then
-            z = False
+            conCassaRitenuta = False
         Else
-            z = True
+            conCassaRitenuta = True
         End If
         Dim riten, cassa, iva, iva_no_casa, totapu As Double
         iva = Val(TextBoxPercentuale.Text) + 100
-        Select Case z
+        Select Case conCassaRitenuta
             Case False
                 iva_no_casa = Val(TextBox6.Text)
                 ' This removes IVA only: at 22%, a total of 122.00 gives 100.00 and 22.00 IVA. The
@@ -123,47 +120,47 @@ Public Class Form3
         TextBoxEsente.Text.Replace(".", ",")
 
         percent()
-        Dim z As Boolean
+        Dim conCassaRitenuta As Boolean
         If coef = 0 Then
-            z = False
+            conCassaRitenuta = False
         Else
-            z = True
+            conCassaRitenuta = True
         End If
-        Dim rate, cassa, iva As Double
+        Dim imponibile, iva As Double
         iva = Val(TextBoxPercentuale.Text)
-        rate = Val(TextBoxTotale.Text)
+        imponibile = Val(TextBoxTotale.Text)
         Dim esente As Double = Val(TextBoxEsente.Text)
         iva = 1 + (iva / 100)
         ' A zero, negative or non-numeric imponibile ends here with a message.
-        If rate > 0 Then
+        If imponibile > 0 Then
             ' Accepts IVA rates from 0 to 50 percent.
             If iva < 1 Or iva > 1.5 Then
                 MessageBox.Show("Valore dell' IVA non valido.") : Cancella()
                 Exit Sub
             End If
-            Select Case z
+            Select Case conCassaRitenuta
                 Case False
                     'niente cassa
                     Dim tot, ivak As Double
                     iva = Val(TextBoxPercentuale.Text) / 100
-                    ivak = rate * iva
-                    tot = rate + ivak
+                    ivak = imponibile * iva
+                    tot = imponibile + ivak
                     TextBox7.Text = Format(ivak, "0.00")
                     TextBox6.Text = Format(tot + esente, "0.00")
                     Button1.Enabled = True
                 Case True
                     'la cassa
-                    Dim tot, cassak, ivak, rita As Double
+                    Dim cassak, ivak, rita As Double
                     iva = Val(TextBoxPercentuale.Text) / 100
-                    cassak = rate * b
+                    cassak = imponibile * aliquotaCassa
                     TextBox4.Text = Format(cassak, "0.00")
-                    rita = rate * c
+                    rita = imponibile * aliquotaRitenuta
                     TextBox5.Text = Format(-1 * rita, "0.00")
-                    ivak = (rate + cassak) * iva
+                    ivak = (imponibile + cassak) * iva
                     TextBox7.Text = Format(ivak, "0.00")
                     ' With 1000, 4% cassa, 20% ritenuta and 22% IVA this gives 1000 + 40 + 228.80
                     ' − 200 = 1068.80, plus any exempt amount.
-                    TextBox6.Text = Format(rate + cassak + ivak + esente - rita, "0.00")
+                    TextBox6.Text = Format(imponibile + cassak + ivak + esente - rita, "0.00")
                     Button1.Enabled = True
             End Select
         Else
@@ -193,13 +190,12 @@ Public Class Form3
     End Sub
 
     Private Sub savetxt(ByVal namefile As String)
-        Dim percorsofile As String = namefile
         Dim today As DateTime
         today = DateTime.Now
         Try
             ' An existing file is overwritten. Using closes the writer even when a write fails,
             ' and the error is only shown to the user.
-            Using outputFile As New IO.StreamWriter(percorsofile)
+            Using outputFile As New IO.StreamWriter(namefile)
                 outputFile.WriteLine(today)
                 outputFile.WriteLine("...................")
                 outputFile.WriteLine("Fattura n. :")
