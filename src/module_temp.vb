@@ -4,8 +4,7 @@ Module Module_temp
     ''' GetTempPath ends with a separator, so callers append a file name directly.
     ''' </summary>
     Public Function dirtemp() As String
-        Dim tempDirectory As String = System.IO.Path.GetTempPath()
-        dir_temp = tempDirectory
+        dir_temp = System.IO.Path.GetTempPath()
         Return dir_temp
     End Function
 End Module

@@ -8,7 +8,7 @@ Module testo
     ''' Example: 1000, 4, 22 and 20 with spesa 50 give cassa 40, VAT 228.80, total 1268.80,
     ''' withholding 200 and netto 1118.80.
     ''' </summary>
-    Public Sub filetxt(fil As String, imponibile As Decimal, percCassa As Decimal, percIva As Decimal, percRitenuta As Decimal)
+    Public Sub filetxt(filePath As String, imponibile As Decimal, percCassa As Decimal, percIva As Decimal, percRitenuta As Decimal)
         ' Calcola gli importi
         Dim cassaAmount As Decimal = Math.Round(imponibile * (percCassa / 100), 2)
         Dim taxableAmount As Decimal = imponibile + cassaAmount
@@ -28,8 +28,6 @@ Module testo
                                    $"Spesa esente IVA): {spesa:C}{Environment.NewLine}" &
                                    $"-------------------------{Environment.NewLine}" &
                                    $"NETTO DA VERSARE: {nettoAmount:C}"
-
-        Dim filePath As String = fil
 
         ' Scrive il contenuto nel file
         Try
